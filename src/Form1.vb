@@ -78,6 +78,11 @@ ByVal e As System.EventArgs) Handles Me.BindingContextChanged
         cmbWires.Items.Add("Three Wires")
         cmbWires.Items.Add("Four Wires")
 
+        'Menu
+        mMenu.MenuItems.Add("&Com Config", AddressOf mnuAbrir_Click)
+        mMenu.MenuItems.Add("&About", AddressOf mnuAbrir_Click)
+        mMenu.MenuItems.Add("Sair", AddressOf mnuAbrir_Click)
+        Me.Menu = mMenu
 
         '---------------------------------------------------------------------
 
@@ -285,10 +290,10 @@ TrataErro:
 
             'Desliga HartCurrent caso esteja ligado
             If bFlagCurrent Then
-                WriteCmd(5, 0, Float_Ieee(0))
-                bFlagCurrent = False
                 RdBtt4mA.Checked = False
                 RdBtt20mA.Checked = False
+                WriteCmd(5, 0, Float_Ieee(0))
+                bFlagCurrent = False
             End If
 
             TesteString = e.Node.FullPath
