@@ -53,6 +53,11 @@ Public Class JobTests
         Return Device.Log.Where(Function(s) s.StartsWith(sStart)).ToList()
     End Function
 
+    ' "41A0CCCD" as the stand-in logs it, "41 A0 CC CD"
+    Private Shared Function Spaced(ByVal sHex As String) As String
+        Return sHex.Insert(6, " ").Insert(4, " ").Insert(2, " ")
+    End Function
+
     <Fact>
     Public Sub ProgramStartsWithMainWindow()
         RunOnUi(Sub()
@@ -169,13 +174,16 @@ Public Class JobTests
                     SelectNode(f, "Trim Current")
                     Assert.Equal(8.0, CDbl(f.txtCurrentActual.Text))
                     Assert.Equal({"Trim Current: Please, select the current!"}, Dialogs(Sub() f.ApplyCurrent.PerformClick()))
+                    f.txtNewCurrent.Text = CStr(4.02)
                     f.RdBtt4mA.Checked = True
                     Assert.Equal(4.0!, LoopCurrent())
+                    Assert.Equal({"Trim Current: Trim Accomplished!"}, Dialogs(Sub() f.ApplyCurrent.PerformClick()))
                     f.RdBtt20mA.Checked = True
                     Assert.Equal(20.0!, LoopCurrent())
                     f.txtNewCurrent.Text = CStr(20.1)
                     Assert.Equal({"Trim Current: Trim Accomplished!"}, Dialogs(Sub() f.ApplyCurrent.PerformClick()))
-                    Assert.Single(Frames("02 05 02 " & Float_Ieee(20.1).Insert(6, " ").Insert(4, " ").Insert(2, " ")))
+                    Assert.Single(Frames("02 05 01 " & Spaced(Float_Ieee(4.02))))
+                    Assert.Single(Frames("02 05 02 " & Spaced(Float_Ieee(20.1))))
                 End Sub)
     End Sub
 
