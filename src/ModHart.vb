@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Serial link to the ITT11. Every request frame (02, len, cmd, data, XOR checksum) waits for one
-''' reply frame (06, count, cmd, response code, data, XOR checksum); the reply's bytes after count
-''' land in sDataHartCmd as hex pairs joined by spaces, or "" when no good reply came.
+''' reply frame (06, count, cmd, response code, data, XOR checksum); its cmd, response code and
+''' data land in sDataHartCmd as hex pairs joined by spaces, or "" when no good reply came.
 ''' </summary>
 Public Module ModHart
 
