@@ -402,9 +402,9 @@ TrataErro:
         'Verificando campos
         Application.DoEvents()
 
-        ' Only emptiness is checked. CSng parses with the current culture, so the decimal
-        ' separator must match the Windows settings, and non-numeric text raises an exception.
-        If (txtLowerValue.Text <> "") And (txtUpperValue.Text <> "") Then
+        ' Both fields must be numbers. CSng parses with the current culture, so the decimal
+        ' separator must match the Windows settings.
+        If IsNumeric(txtLowerValue.Text) And IsNumeric(txtUpperValue.Text) Then
             If (RdBttUpscale.Checked) Then      'Upscale
 
                 ' The + operator on strings concatenates: lower float, then upper float, then unit
@@ -425,7 +425,7 @@ TrataErro:
         Application.DoEvents()
 
         'Verificando campo
-        If txtDamping.Text <> "" Then
+        If IsNumeric(txtDamping.Text) Then
             'Escrevendo dado no Device
             WriteCmd(5, 5, Float_Ieee(CSng(txtDamping.Text)))
             System.Threading.Thread.Sleep(500)
@@ -450,7 +450,7 @@ TrataErro:
         If RdBtt4mA.Checked = False And RdBtt20mA.Checked = False Then
             MsgBox("Please, select the current!", MsgBoxStyle.Information, "Trim Current")
         Else
-            If txtNewCurrent.Text <> "" Then
+            If IsNumeric(txtNewCurrent.Text) Then
 
                 If RdBtt4mA.Checked Then
                     WriteCmd(5, 1, Float_Ieee(CSng(txtNewCurrent.Text)))

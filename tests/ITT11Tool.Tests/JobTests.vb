@@ -149,6 +149,8 @@ Public Class JobTests
                     Assert.True(f.RdBttUpscale.Checked)
                     f.txtUpperValue.Text = ""
                     f.BttWriteMeasuringRange.PerformClick()
+                    f.txtUpperValue.Text = "abc"
+                    f.BttWriteMeasuringRange.PerformClick()
                     Assert.Equal(2, Frames("02 0B 07").Count)
                 End Sub)
     End Sub
@@ -162,6 +164,8 @@ Public Class JobTests
                     f.BttWriteDamping.PerformClick()
                     Assert.Equal(2.5, CDbl(f.txtDamping.Text))
                     f.txtDamping.Text = ""
+                    f.BttWriteDamping.PerformClick()
+                    f.txtDamping.Text = "abc"
                     f.BttWriteDamping.PerformClick()
                     Assert.Single(Frames("02 05 05"))
                 End Sub)
@@ -182,6 +186,8 @@ Public Class JobTests
                     Assert.Equal(20.0!, LoopCurrent())
                     f.txtNewCurrent.Text = CStr(20.1)
                     Assert.Equal({"Trim Current: Trim Accomplished!"}, Dialogs(Sub() f.ApplyCurrent.PerformClick()))
+                    f.txtNewCurrent.Text = "abc"
+                    Assert.Empty(Dialogs(Sub() f.ApplyCurrent.PerformClick()))
                     Assert.Single(Frames("02 05 01 " & Spaced(Float_Ieee(4.02))))
                     Assert.Single(Frames("02 05 02 " & Spaced(Float_Ieee(20.1))))
                 End Sub)
