@@ -471,14 +471,15 @@ TrataErro:
     End Sub
 
     ''' <summary>
-    ''' Both CheckedChanged handlers send 4 when RdBtt4mA is checked and 20 otherwise. Each one sets
-    ''' bFlagCurrent, so a 0 is sent later on a tree change or on dispose.
+    ''' Both CheckedChanged handlers send 4 when RdBtt4mA is checked, 20 when RdBtt20mA is checked
+    ''' and nothing when both are unchecked. Each one sets bFlagCurrent, so a 0 is sent later on a
+    ''' tree change or on dispose.
     ''' </summary>
     Private Sub RdBtt4mA_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RdBtt4mA.CheckedChanged
         'Lista Current
         If RdBtt4mA.Checked Then
             WriteCmd(5, 0, Float_Ieee(4))
-        Else
+        ElseIf RdBtt20mA.Checked Then
             WriteCmd(5, 0, Float_Ieee(20))
         End If
         bFlagCurrent = True
@@ -488,7 +489,7 @@ TrataErro:
         'Ativa Current
         If RdBtt4mA.Checked Then
             WriteCmd(5, 0, Float_Ieee(4))
-        Else
+        ElseIf RdBtt20mA.Checked Then
             WriteCmd(5, 0, Float_Ieee(20))
         End If
         bFlagCurrent = True

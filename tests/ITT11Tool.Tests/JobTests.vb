@@ -216,6 +216,7 @@ Public Class JobTests
                     SelectNode(f, "Monitoring")
                     Assert.Equal(8.0!, LoopCurrent())
                     Assert.Equal(8.0, CDbl(f.txtCurrent.Text))
+                    Assert.Empty(Frames("02 05 00 " & Spaced(Float_Ieee(20))))
                     SelectNode(f, "Trim Current")
                     f.RdBtt20mA.Checked = True
                     f.Close()
