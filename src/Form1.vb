@@ -535,13 +535,16 @@ TrataErro:
     Private Sub BttEnableComm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BttEnableComm.Click
         'Verificando e inicializando a porta COM
         If cmbSerialPort.Text <> "" Then
-            ' sSerialPort must be set before Init runs. bConnected becomes true only when
-            ' bOpenPort reports the port open, and this handler never sets it back to false.
+            ' sSerialPort must be set before Init runs. bConnected follows bOpenPort, so a port
+            ' that fails to open leaves the device offline.
             sSerialPort = cmbSerialPort.Text
             Init()
             If bOpenPort Then
                 lbStatusComm.Text = "Connected"
                 bConnected = True
+            Else
+                lbStatusComm.Text = "Disconnected"
+                bConnected = False
             End If
         End If
 

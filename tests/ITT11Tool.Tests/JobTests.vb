@@ -87,6 +87,10 @@ Public Class JobTests
                     Assert.Equal("COM3", f.cmbSerialPort.Text)
                     f.BttEnableComm.PerformClick()
                     Assert.Equal("Connected", f.lbStatusComm.Text)
+                    ChoosePort(f, "COM4")
+                    f.BttEnableComm.PerformClick()
+                    Assert.Equal("Disconnected", f.lbStatusComm.Text)
+                    Assert.False(f.bConnected)
                 End Sub)
     End Sub
 
