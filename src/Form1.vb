@@ -440,11 +440,6 @@ TrataErro:
     ''' send the value typed in txtNewCurrent.
     ''' </summary>
     Private Sub ApplyCurrent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApplyCurrent.Click
-        Dim x, y As Integer
-        Dim z As String
-
-        x = 2
-        z = "0.1"
         ' Selecting a radio button already sent the fixed current through the CheckedChanged
         ' handlers, so a target must be chosen first.
         If RdBtt4mA.Checked = False And RdBtt20mA.Checked = False Then
@@ -455,12 +450,12 @@ TrataErro:
                 If RdBtt4mA.Checked Then
                     WriteCmd(5, 1, Float_Ieee(CSng(txtNewCurrent.Text)))
                     System.Threading.Thread.Sleep(500)
-                    y = MsgBox("Trim Accomplished!", MsgBoxStyle.Information, "Trim Current")
+                    MsgBox("Trim Accomplished!", MsgBoxStyle.Information, "Trim Current")
 
                 ElseIf RdBtt20mA.Checked Then
                     WriteCmd(5, 2, Float_Ieee(CSng(txtNewCurrent.Text)))
                     System.Threading.Thread.Sleep(500)
-                    y = MsgBox("Trim Accomplished!", MsgBoxStyle.Information, "Trim Current")
+                    MsgBox("Trim Accomplished!", MsgBoxStyle.Information, "Trim Current")
 
                 End If
 
